@@ -547,7 +547,6 @@ Public Class SystemAnalysis
             ' fresh load.
             If Me.boxLogical.Text <> get_string("Please select a disk drive:") Then
                 Me.lbLogical.Items.Clear()
-                ThreadLogicalDisks.RunWorkerAsync()
                 ' The combo stays disabled until AnalysisWorkersCompleted runs. This keeps a
                 ' second choice from calling RunWorkerAsync on a busy worker, which would throw.
                 boxLogical.Enabled = False
@@ -557,6 +556,7 @@ Public Class SystemAnalysis
                 ' example, "Local Disk (C:)" gives "C:".
                 Dim Drive_type As String = Me.boxLogical.Text.Remove(0, Me.boxLogical.Text.IndexOf("(") + 1)
                 disk_drive_selected = Drive_type.TrimEnd(")"c)
+                ThreadLogicalDisks.RunWorkerAsync()
             End If
 
         Catch ex As Exception
@@ -568,11 +568,11 @@ Public Class SystemAnalysis
         Try
             If Me.boxHDD.Text <> get_string("Please select a hard drive:") Then
                 Me.lbHDD.Items.Clear()
-                ThreadHardDrive.RunWorkerAsync()
                 boxHDD.Enabled = False
                 API.start_progress_marquee(True)
 
                 hard_drive_selected = boxHDD.Text
+                ThreadHardDrive.RunWorkerAsync()
             End If
 
         Catch ex As Exception
@@ -584,11 +584,11 @@ Public Class SystemAnalysis
         Try
             If Me.cboNetwork.Text <> get_string("Please select a network adapter:") Then
                 Me.lbNetwork.Items.Clear()
-                ThreadNetwork.RunWorkerAsync()
                 cboNetwork.Enabled = False
                 API.start_progress_marquee(True)
 
                 network_adapter_selected = cboNetwork.Text
+                ThreadNetwork.RunWorkerAsync()
             End If
 
         Catch ex As Exception
