@@ -1,5 +1,3 @@
-Imports System.Management
-
 ''' <summary>
 ''' The BIOS, read from WMI's Win32_BIOS.
 ''' </summary>

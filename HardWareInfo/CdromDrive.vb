@@ -1,5 +1,3 @@
-Imports System.Management
-
 ''' <summary>
 ''' A CD drive, read from WMI's Win32_CDROMDrive. Its id is the DeviceID.
 ''' </summary>

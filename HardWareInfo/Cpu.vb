@@ -1,5 +1,3 @@
-Imports System.Management
-
 ''' <summary>
 ''' A processor, read from WMI's Win32_Processor. Its id is the DeviceID, such as "CPU0".
 ''' </summary>

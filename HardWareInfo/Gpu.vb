@@ -1,5 +1,3 @@
-Imports System.Management
-
 ''' <summary>
 ''' A graphics card, read from WMI's Win32_VideoController. Its id is the DeviceID, such as
 ''' "VideoController1".

@@ -1,5 +1,3 @@
-Imports System.Management
-
 ''' <summary>
 ''' A disk drive, read from WMI's Win32_DiskDrive. Its id is the DeviceID, such as "\\.\PHYSICALDRIVE0".
 ''' </summary>

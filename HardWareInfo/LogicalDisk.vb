@@ -1,5 +1,3 @@
-Imports System.Management
-
 ''' <summary>
 ''' A logical disk, read from WMI's Win32_LogicalDisk. Its id is the DeviceID, such as "C:".
 ''' </summary>

@@ -1,5 +1,3 @@
-Imports System.Management
-
 ''' <summary>
 ''' The motherboard, read from WMI's Win32_BaseBoard.
 ''' </summary>

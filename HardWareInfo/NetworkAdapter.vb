@@ -1,5 +1,3 @@
-Imports System.Management
-
 ''' <summary>
 ''' A network adapter, read from WMI's Win32_NetworkAdapter. Its id is the DeviceID, such as "1".
 ''' </summary>

@@ -1,5 +1,3 @@
-Imports System.Management
-
 ''' <summary>
 ''' A memory stick, read from WMI's Win32_PhysicalMemory. Its id is the Tag, such as
 ''' "Physical Memory 0".

@@ -1,5 +1,3 @@
-Imports System.Management
-
 ''' <summary>
 ''' Reads the instances of a WMI class for the hardware classes. Each instance is found by its WMI
 ''' key, and its values are read as WMI holds them.

@@ -1,5 +1,3 @@
-Imports HardWareInfo
-
 ' The form, the clipboard and WMI_REPOSITORY belong to the whole process: one test at a time.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 

@@ -1,5 +1,3 @@
-Imports Microsoft.Win32
-
 ''' <summary>
 ''' One test for each job of the form, through the form as the program creates it.
 ''' </summary>
@@ -181,6 +179,19 @@ Public Class SystemAnalysisTests
             form.SaveListToTextFileToolStripMenuItem.PerformClick()
             Assert.Equal(Rows(form.lbWindows).Select(Function(row) row.Replace("=", "  {") & "}"), IO.File.ReadAllLines(log_file))
         End Using
+    End Sub
+
+    <Fact>
+    Sub ErrorsAreWrittenToTheErrorLog()
+        Dim error_log As String = IO.Path.Combine(Application.LocalUserAppDataPath, "error.log")
+        IO.File.Delete(error_log)
+
+        Using form = OpenForm()
+            Environment.SetEnvironmentVariable("WMI_REPOSITORY", "/no/such/repository.wmi")
+            form.tabAnalysis.SelectedTab = form.tabGraphics
+        End Using
+
+        Assert.Contains("/no/such/repository.wmi", IO.File.ReadAllText(error_log))
     End Sub
 
     Private Function AllControls(ByVal parent As Control) As List(Of Control)
