@@ -3,8 +3,8 @@
 ' "SELECT ... FROM Win32_ClassName" is answered with every instance of that class in a repository
 ' file, read on each query: the file that the WMI_REPOSITORY environment variable names, else
 ' machine.wmi beside this assembly. In that file a line "[Win32_ClassName]" opens an instance and
-' "Property=Value" lines follow; "{a,b}" is an array. A property that an instance does not list
-' is null.
+' "Property=Value" lines follow; "{a,b}" is an array, and a value in double quotes is a string as
+' it stands, such as a GUID in braces. A property that an instance does not list is null.
 
 ''' <summary>
 ''' Runs a WQL query against the repository file.
@@ -37,7 +37,9 @@ Public Class ManagementObjectSearcher
                 Dim name As String = line.Substring(0, line.IndexOf("="c)).Trim()
                 Dim value As String = line.Substring(line.IndexOf("="c) + 1).Trim()
 
-                If value.StartsWith("{") AndAlso value.EndsWith("}") Then
+                If value.Length > 1 AndAlso value.StartsWith("""") AndAlso value.EndsWith("""") Then
+                    instance.properties(name) = value.Substring(1, value.Length - 2)
+                ElseIf value.StartsWith("{") AndAlso value.EndsWith("}") Then
                     instance.properties(name) = Array.ConvertAll(value.Trim("{"c, "}"c).Split(New Char() {","c}, StringSplitOptions.RemoveEmptyEntries), Function(element) element.Trim())
                 Else
                     instance.properties(name) = value
