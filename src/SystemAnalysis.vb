@@ -65,9 +65,10 @@ Public Class SystemAnalysis
             lbWindows.BeginInvoke(New AddHardwareValue(AddressOf AddHardwareItem), New Object() {os_ver, get_string("Windows Version"), Me.lbWindows})
             lbWindows.BeginInvoke(New AddHardwareValue(AddressOf AddHardwareItem), New Object() {System.Environment.MachineName.ToString(), get_string("Machine Name"), Me.lbWindows})
 
-            ' TickCount counts milliseconds, and each \ truncates. For example, 7,260,000 ms
-            ' becomes 7,260 s and then 121 minutes.
-            Dim total_hours As Double = System.Environment.TickCount
+            ' TickCount counts milliseconds in 32 bits and turns negative after about 24.9 days,
+            ' so it is read as unsigned. Each \ truncates. For example, 7,260,000 ms becomes
+            ' 7,260 s and then 121 minutes.
+            Dim total_hours As Double = System.Environment.TickCount And &HFFFFFFFFL
             total_hours = total_hours \ 1000 \ 60
             lbWindows.BeginInvoke(New AddHardwareValue(AddressOf AddHardwareItem), New Object() {total_hours.ToString, get_string("System Uptime (minutes)"), Me.lbWindows})
 
@@ -576,7 +577,7 @@ Public Class SystemAnalysis
             End If
 
         Catch ex As Exception
-
+            write_error(ex)
         End Try
     End Sub
 
@@ -620,18 +621,18 @@ Public Class SystemAnalysis
     End Sub
 
     ''' <summary>
-    ''' Shared completion handler for every worker. It stops the marquee and re-enables all the
-    ''' selection combos, even ones whose worker never ran.
+    ''' Shared completion handler for every worker. It stops the marquee and re-enables each
+    ''' selection combo whose worker is not still running, including ones whose worker never ran.
     ''' </summary>
     Private Sub AnalysisWorkersCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles ThreadCDDrive.RunWorkerCompleted, ThreadProcessor.RunWorkerCompleted, _
           ThreadHardDrive.RunWorkerCompleted, ThreadLogicalDisks.RunWorkerCompleted, ThreadMotherboard.RunWorkerCompleted, ThreadMemory.RunWorkerCompleted, _
            ThreadBios.RunWorkerCompleted, ThreadNetwork.RunWorkerCompleted, ThreadGraphics.RunWorkerCompleted
         API.start_progress_marquee(False)
 
-        boxHDD.Enabled = True
-        boxLogical.Enabled = True
-        cboNetwork.Enabled = True
-        cboGraphics.Enabled = True
+        boxHDD.Enabled = Not ThreadHardDrive.IsBusy
+        boxLogical.Enabled = Not ThreadLogicalDisks.IsBusy
+        cboNetwork.Enabled = Not ThreadNetwork.IsBusy
+        cboGraphics.Enabled = Not ThreadGraphics.IsBusy
 
     End Sub
 
