@@ -746,11 +746,11 @@ Public Class SystemAnalysis
             Elements(22) = "8"
             Elements(23) = "9"
 
-            Dim hsi, hh_ As Integer
-            ' hsi is the output length: 29 characters, made of 25 key characters and 4 dashes. hh_
+            Dim key_length, divided_bytes As Integer
+            ' The output is 29 characters long, made of 25 key characters and 4 dashes. divided_bytes
             ' is the number of bytes divided on each pass.
-            hsi = 29
-            hh_ = 15
+            key_length = 29
+            divided_bytes = 15
 
             Dim key_cache(15) As String
             Dim Key(30) As String
@@ -764,33 +764,33 @@ Public Class SystemAnalysis
             Next i
 
             Dim keyOutput As String
-            Dim hi_, ke As Integer
+            Dim byte_index, position As Integer
 
             keyOutput = ""
 
             ' Characters are produced from the last position back to the first and appended, so
             ' keyOutput is reversed at the end.
-            For ke = hsi - 1 To 0 Step -1
-                ' A dash goes where (ke + 1) is a multiple of 6, that is ke = 23, 17, 11 and 5.
-                ' After reversal this gives five groups of five characters.
-                If ((ke + 1) Mod 6) = 0 Then
-                    Key(ke) = "-"
+            For position = key_length - 1 To 0 Step -1
+                ' A dash goes where (position + 1) is a multiple of 6, that is position = 23, 17, 11
+                ' and 5. After reversal this gives five groups of five characters.
+                If ((position + 1) Mod 6) = 0 Then
+                    Key(position) = "-"
                     keyOutput = keyOutput & "-"
                 Else
-                    Dim hN As Integer = 0
+                    Dim remainder As Integer = 0
                     ' Long division by 24 of the number held in key_cache, with index 14 as the
-                    ' most significant byte. Each byte is replaced by its quotient, and hN ends as
-                    ' the remainder, which picks the character.
-                    For hi_ = hh_ - 1 To 0 Step -1
-                        ' Or works like + here because hN * 256 has zero low bits and each byte
-                        ' stays below 256. For example, hN = 5 with byte 48 gives 1328, which
-                        ' yields quotient 55 and remainder 8.
-                        Dim x As Integer = CInt((hN * 256) Or key_cache(hi_))
-                        key_cache(hi_) = (x \ 24)
-                        hN = x Mod 24
-                    Next hi_
-                    Key(ke) = Elements(hN)
-                    keyOutput = keyOutput & Elements(hN)
+                    ' most significant byte. Each byte is replaced by its quotient, and remainder ends
+                    ' as the remainder of the whole division, which picks the character.
+                    For byte_index = divided_bytes - 1 To 0 Step -1
+                        ' Or works like + here because remainder * 256 has zero low bits and each
+                        ' byte stays below 256. For example, remainder = 5 with byte 48 gives 1328,
+                        ' which yields quotient 55 and remainder 8.
+                        Dim x As Integer = CInt((remainder * 256) Or key_cache(byte_index))
+                        key_cache(byte_index) = (x \ 24)
+                        remainder = x Mod 24
+                    Next byte_index
+                    Key(position) = Elements(remainder)
+                    keyOutput = keyOutput & Elements(remainder)
                 End If
             Next
 
