@@ -16,7 +16,7 @@ Public Class SystemAnalysis
     Dim network_adapter_selected As String
     Dim graphics_card_selected As String
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub SystemAnalysis_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' The CD tab starts hidden, though its text and handlers are still set up.
         tabCDDrive.Visible = False
 
@@ -384,8 +384,8 @@ Public Class SystemAnalysis
 
                     ' The percentage uses the truncated MiB values, not the byte counts. For
                     ' example, 119,235 free of 476,940 MiB gives 25 (%).
-                    Dim Fr_Hd_per As Double = FormatNumber(Math.Round(free_space_in_mb / size_in_mb * 100, 2))
-                    Me.lbLogical.BeginInvoke(New AddHardwareValue(AddressOf AddHardwareItem), New Object() {Fr_Hd_per & "%", get_string("Space Remaining:"), Me.lbLogical})
+                    Dim free_space_percent As Double = FormatNumber(Math.Round(free_space_in_mb / size_in_mb * 100, 2))
+                    Me.lbLogical.BeginInvoke(New AddHardwareValue(AddressOf AddHardwareItem), New Object() {free_space_percent & "%", get_string("Space Remaining:"), Me.lbLogical})
 
 
                 Catch ex As Exception
@@ -555,8 +555,8 @@ Public Class SystemAnalysis
 
                 ' Removes everything up to and including the first "(", then trailing ")". For
                 ' example, "Local Disk (C:)" gives "C:".
-                Dim Drive_type As String = Me.boxLogical.Text.Remove(0, Me.boxLogical.Text.IndexOf("(") + 1)
-                disk_drive_selected = Drive_type.TrimEnd(")"c)
+                Dim drive_caption As String = Me.boxLogical.Text.Remove(0, Me.boxLogical.Text.IndexOf("(") + 1)
+                disk_drive_selected = drive_caption.TrimEnd(")"c)
                 ThreadLogicalDisks.RunWorkerAsync()
             End If
 
