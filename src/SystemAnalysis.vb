@@ -68,9 +68,9 @@ Public Class SystemAnalysis
             ' TickCount counts milliseconds in 32 bits and turns negative after about 24.9 days,
             ' so it is read as unsigned. Each \ truncates. For example, 7,260,000 ms becomes
             ' 7,260 s and then 121 minutes.
-            Dim total_hours As Double = System.Environment.TickCount And &HFFFFFFFFL
-            total_hours = total_hours \ 1000 \ 60
-            lbWindows.BeginInvoke(New AddHardwareValue(AddressOf AddHardwareItem), New Object() {total_hours.ToString, get_string("System Uptime (minutes)"), Me.lbWindows})
+            Dim uptime As Double = System.Environment.TickCount And &HFFFFFFFFL
+            uptime = uptime \ 1000 \ 60
+            lbWindows.BeginInvoke(New AddHardwareValue(AddressOf AddHardwareItem), New Object() {uptime.ToString, get_string("System Uptime (minutes)"), Me.lbWindows})
 
             lbWindows.BeginInvoke(New AddHardwareValue(AddressOf AddHardwareItem), New Object() {System.Environment.Version.ToString(), get_string("CLR Version"), Me.lbWindows})
             lbWindows.BeginInvoke(New AddHardwareValue(AddressOf AddHardwareItem), New Object() {System.Environment.UserName.ToString(), get_string("Current User Name"), Me.lbWindows})
@@ -646,14 +646,14 @@ Public Class SystemAnalysis
     ''' Must run on the UI thread, which the BeginInvoke calls ensure. Each row holds the label at
     ''' index 0 and the value at index 1.
     ''' </summary>
-    Sub AddHardwareItem(ByVal items As String, ByVal types As String, ByVal lv As ListView)
+    Sub AddHardwareItem(ByVal item As String, ByVal type As String, ByVal lv As ListView)
         Dim element(1) As String
         Try
-            element(0) = types
-            element(1) = items
+            element(0) = type
+            element(1) = item
 
-            Dim i As New ListViewItem(element)
-            lv.Items.Add(i)
+            Dim row As New ListViewItem(element)
+            lv.Items.Add(row)
         Catch ex As Exception
             write_error(ex)
         End Try
