@@ -63,7 +63,7 @@ Public Class SystemAnalysis
             ' BeginInvoke from the UI thread only queues the call. These rows are added after the
             ' Load handler returns, in the order queued here.
             lbWindows.BeginInvoke(New AddHardwareValue(AddressOf AddHardwareItem), New Object() {os_ver, get_string("Windows Version"), Me.lbWindows})
-            lbWindows.BeginInvoke(New AddHardwareValue(AddressOf AddHardwareItem), New Object() {System.Environment.MachineName.ToString(), get_string("Machine Name"), Me.lbWindows})
+            lbWindows.BeginInvoke(New AddHardwareValue(AddressOf AddHardwareItem), New Object() {System.Environment.MachineName, get_string("Machine Name"), Me.lbWindows})
 
             ' TickCount counts milliseconds in 32 bits and turns negative after about 24.9 days,
             ' so it is read as unsigned. Each \ truncates. For example, 7,260,000 ms becomes
@@ -73,7 +73,7 @@ Public Class SystemAnalysis
             lbWindows.BeginInvoke(New AddHardwareValue(AddressOf AddHardwareItem), New Object() {uptime.ToString, get_string("System Uptime (minutes)"), Me.lbWindows})
 
             lbWindows.BeginInvoke(New AddHardwareValue(AddressOf AddHardwareItem), New Object() {System.Environment.Version.ToString(), get_string("CLR Version"), Me.lbWindows})
-            lbWindows.BeginInvoke(New AddHardwareValue(AddressOf AddHardwareItem), New Object() {System.Environment.UserName.ToString(), get_string("Current User Name"), Me.lbWindows})
+            lbWindows.BeginInvoke(New AddHardwareValue(AddressOf AddHardwareItem), New Object() {System.Environment.UserName, get_string("Current User Name"), Me.lbWindows})
             lbWindows.BeginInvoke(New AddHardwareValue(AddressOf AddHardwareItem), New Object() {System.Environment.SystemDirectory, get_string("System Directory Path"), Me.lbWindows})
             ' The key text comes from GetWindowsSerial, which returns "N/A" or the translated
             ' error text instead of throwing.
@@ -785,7 +785,7 @@ Public Class SystemAnalysis
                         ' Or works like + here because remainder * 256 has zero low bits and each
                         ' byte stays below 256. For example, remainder = 5 with byte 48 gives 1328,
                         ' which yields quotient 55 and remainder 8.
-                        Dim x As Integer = CInt((remainder * 256) Or key_cache(byte_index))
+                        Dim x As Integer = (remainder * 256) Or key_cache(byte_index)
                         key_cache(byte_index) = (x \ 24)
                         remainder = x Mod 24
                     Next byte_index
