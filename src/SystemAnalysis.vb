@@ -705,15 +705,7 @@ Public Class SystemAnalysis
             Dim Key_Value = My.Computer.Registry.GetValue(KeyPath, ValueName, 0)
             If Key_Value Is Nothing Then Return "N/A"
 
-
-            'Separates the key value into many segments
             Dim i, Start, Finish As Integer
-            Dim strValue, HexValue As String
-
-            strValue = ""
-            For i = LBound(Key_Value) To UBound(Key_Value)
-                strValue = strValue & " " & Hex(Key_Value(i))
-            Next
 
             ' Bytes Start through Finish, 16 in all, are copied into key_cache. Only indices 0 to
             ' 14 take part in the division below.
@@ -753,13 +745,10 @@ Public Class SystemAnalysis
             divided_bytes = 15
 
             Dim key_cache(15) As String
-            Dim Key(30) As String
 
-            HexValue = ""
             For i = Start To Finish
 
                 key_cache(i - Start) = Key_Value(i)
-                HexValue += (" " & Hex(key_cache(i - Start)))
 
             Next i
 
@@ -774,7 +763,6 @@ Public Class SystemAnalysis
                 ' A dash goes where (position + 1) is a multiple of 6, that is position = 23, 17, 11
                 ' and 5. After reversal this gives five groups of five characters.
                 If ((position + 1) Mod 6) = 0 Then
-                    Key(position) = "-"
                     keyOutput = keyOutput & "-"
                 Else
                     Dim remainder As Integer = 0
@@ -789,7 +777,6 @@ Public Class SystemAnalysis
                         key_cache(byte_index) = (x \ 24)
                         remainder = x Mod 24
                     Next byte_index
-                    Key(position) = Elements(remainder)
                     keyOutput = keyOutput & Elements(remainder)
                 End If
             Next
