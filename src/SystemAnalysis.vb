@@ -739,8 +739,8 @@ Public Class SystemAnalysis
             Elements(23) = "9"
 
             Dim key_length, divided_bytes As Integer
-            ' The output is 29 characters long, made of 25 key characters and 4 dashes. divided_bytes
-            ' is the number of bytes divided on each pass.
+            ' The output is 29 characters long, made of 25 key characters and 4 dashes.
+            ' divided_bytes is the number of bytes divided on each pass.
             key_length = 29
             divided_bytes = 15
 
@@ -767,8 +767,8 @@ Public Class SystemAnalysis
                 Else
                     Dim remainder As Integer = 0
                     ' Long division by 24 of the number held in key_cache, with index 14 as the
-                    ' most significant byte. Each byte is replaced by its quotient, and remainder ends
-                    ' as the remainder of the whole division, which picks the character.
+                    ' most significant byte. Each byte is replaced by its quotient, and remainder
+                    ' ends as the remainder of the whole division, which picks the character.
                     For byte_index = divided_bytes - 1 To 0 Step -1
                         ' Or works like + here because remainder * 256 has zero low bits and each
                         ' byte stays below 256. For example, remainder = 5 with byte 48 gives 1328,
